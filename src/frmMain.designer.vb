@@ -98,91 +98,89 @@ Partial Class frmMain
     Friend WithEvents txtKP_Money As System.Windows.Forms.TextBox
     Friend WithEvents lblKP_Money As System.Windows.Forms.Label
 
-    'Creates each control with its caption, place and size inside its parent.
-    Private Function NewCtl(Of T As {Control, New})(ByVal parent As Control, ByVal text As String, ByVal x As Integer, ByVal y As Integer, ByVal w As Integer, Optional ByVal h As Integer = 21) As T
-        Dim c As New T With {.Text = text, .Location = New Point(x, y), .Size = New Size(w, h)}
-        parent.Controls.Add(c)
-        Return c
-    End Function
+    'Adds a control to its parent.
+    Private Sub NewCtl(Of T As {Control, New})(ByVal parent As Control, ByRef ctl As T, ByVal text As String, ByVal x As Integer, ByVal y As Integer, ByVal w As Integer, Optional ByVal h As Integer = 21)
+        ctl = New T With {.Text = text, .Location = New Point(x, y), .Size = New Size(w, h)}
+        parent.Controls.Add(ctl)
+    End Sub
 
-    'Creates a control with its caption label in the 60 pixels to its left.
-    Private Function NewField(Of T As {Control, New})(ByVal parent As Control, ByRef label As Label, ByVal caption As String, ByVal x As Integer, ByVal y As Integer, ByVal w As Integer) As T
-        label = NewCtl(Of Label)(parent, caption, x - 60, y + 3, 60)
-        Return NewCtl(Of T)(parent, "", x, y, w)
-    End Function
+    'Adds a control with its label to its left.
+    Private Sub NewField(Of T As {Control, New})(ByVal parent As Control, ByRef ctl As T, ByRef label As Label, ByVal caption As String, ByVal x As Integer, ByVal y As Integer, Optional ByVal w As Integer = 125)
+        NewCtl(parent, label, caption, x - 60, y + 3, 60)
+        NewCtl(parent, ctl, "", x, y, w)
+    End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.components = New System.ComponentModel.Container()
         Me.ClientSize = New Size(820, 650)
         Me.KeyPreview = True
         Me.Text = "订货单"
-        Label18 = NewCtl(Of Label)(Me, "订货单", 10, 5, 200, 20)
-        GroupBox1 = NewCtl(Of GroupBox)(Me, "单据信息", 5, 28, 810, 175)
-        txtNo = NewField(Of TextBox)(GroupBox1, Label2, "单号", 70, 20, 125)
+        NewCtl(Me, Label18, "订货单", 10, 5, 200, 20)
+        NewCtl(Me, GroupBox1, "单据信息", 5, 28, 810, 175)
+        NewField(GroupBox1, txtNo, Label2, "单号", 70, 20)
         txtNo.ReadOnly = True
-        cmbRequest_Dept = NewField(Of ComboBox)(GroupBox1, Label8, "部门", 270, 20, 125)
-        cmbKH_ID = NewField(Of ComboBox)(GroupBox1, Label23, "客户", 470, 20, 125)
-        cmbRequest_Flag = NewField(Of ComboBox)(GroupBox1, Label21, "状态", 670, 20, 125)
-        txtRequest_Date = NewField(Of DateTimePicker)(GroupBox1, lblDate1, "订货日期", 70, 50, 125)
-        txtDelivery_Date = NewField(Of DateTimePicker)(GroupBox1, lblDate2, "交货日期", 270, 50, 125)
-        txtSK_Date = NewField(Of DateTimePicker)(GroupBox1, Label3, "收款日期", 470, 50, 125)
+        NewField(GroupBox1, cmbRequest_Dept, Label8, "部门", 270, 20)
+        NewField(GroupBox1, cmbKH_ID, Label23, "客户", 470, 20)
+        NewField(GroupBox1, cmbRequest_Flag, Label21, "状态", 670, 20)
+        NewField(GroupBox1, txtRequest_Date, lblDate1, "订货日期", 70, 50)
+        NewField(GroupBox1, txtDelivery_Date, lblDate2, "交货日期", 270, 50)
+        NewField(GroupBox1, txtSK_Date, Label3, "收款日期", 470, 50)
         For Each d As DateTimePicker In New DateTimePicker() {txtRequest_Date, txtDelivery_Date, txtSK_Date}
             d.Format = DateTimePickerFormat.Short
         Next
-        cmbSK_Type = NewField(Of ComboBox)(GroupBox1, Label24, "收款方式", 670, 50, 125)
-        cmbDD_Man = NewField(Of ComboBox)(GroupBox1, Label20, "业务员", 70, 80, 125)
-        txtDD_Man_Tel = NewField(Of TextBox)(GroupBox1, Label27, "业务员电话", 270, 80, 125)
-        cmbArea_ID = NewField(Of ComboBox)(GroupBox1, Label26, "区域", 470, 80, 125)
-        txtOrder_No = NewField(Of TextBox)(GroupBox1, Label11, "订单号", 670, 80, 125)
-        txtContactPerson = NewField(Of TextBox)(GroupBox1, Label10, "联系人", 70, 110, 125)
-        txtTel = NewField(Of TextBox)(GroupBox1, Label9, "电话", 270, 110, 125)
-        txtAddress = NewField(Of TextBox)(GroupBox1, Label13, "地址", 470, 110, 325)
-        txtMEMO = NewField(Of TextBox)(GroupBox1, Label12, "备注", 70, 140, 325)
-        PType = NewCtl(Of Panel)(GroupBox1, "", 405, 137, 400, 28)
-        cmbBill_Type = NewField(Of ComboBox)(PType, Label25, "开票类型", 60, 3, 65)
-        cmbSK_PJ = NewField(Of ComboBox)(PType, Label28, "收款票据", 190, 3, 65)
-        txtKP_Money = NewField(Of TextBox)(PType, lblKP_Money, "开票金额", 320, 3, 70)
-        cmbSK_Type.Items.AddRange(New Object() {"现金", "转账", "支票"})
-        cmbBill_Type.Items.AddRange(New Object() {"不开票", "普通发票", "增值税发票"})
-        cmbSK_PJ.Items.AddRange(New Object() {"收据", "发票"})
-        cmbRequest_Flag.Items.AddRange(New Object() {"未审核", "已审核"})
-        GroupBoxP = NewCtl(Of GroupBox)(Me, "商品", 5, 205, 810, 80)
-        txtProduct_Code = NewField(Of TextBox)(GroupBoxP, Label5, "商品编码", 70, 20, 125)
-        txtProduct_Name = NewField(Of TextBox)(GroupBoxP, Label14, "名称", 270, 20, 125)
-        txtProduct_Model = NewField(Of TextBox)(GroupBoxP, Label15, "型号", 470, 20, 125)
-        txtProduct_Unit = NewField(Of TextBox)(GroupBoxP, Label16, "单位", 670, 20, 125)
-        txtSale_Price = NewField(Of TextBox)(GroupBoxP, Label17, "零售价", 70, 50, 50)
-        txtAmount = NewField(Of TextBox)(GroupBoxP, Label19, "数量", 180, 50, 50)
-        txtProductPrice = NewField(Of TextBox)(GroupBoxP, Label4, "单价", 290, 50, 50)
-        txtProduct_Money = NewField(Of TextBox)(GroupBoxP, Label6, "金额", 400, 50, 50)
-        txtZKL = NewField(Of TextBox)(GroupBoxP, lblzkl, "折扣率", 510, 50, 50)
-        btnAdd = NewCtl(Of Button)(GroupBoxP, "新增", 580, 48, 65, 25)
-        btnUpdate = NewCtl(Of Button)(GroupBoxP, "修改", 655, 48, 65, 25)
-        btnDel = NewCtl(Of Button)(GroupBoxP, "删除", 730, 48, 65, 25)
-        GroupBox2 = NewCtl(Of GroupBox)(Me, "明细", 5, 290, 810, 230)
-        dvMain = NewCtl(Of DataGridView)(GroupBox2, "", 5, 15, 800, 210)
+        NewField(GroupBox1, cmbSK_Type, Label24, "收款方式", 670, 50)
+        NewField(GroupBox1, cmbDD_Man, Label20, "业务员", 70, 80)
+        NewField(GroupBox1, txtDD_Man_Tel, Label27, "业务员电话", 270, 80)
+        NewField(GroupBox1, cmbArea_ID, Label26, "区域", 470, 80)
+        NewField(GroupBox1, txtOrder_No, Label11, "订单号", 670, 80)
+        NewField(GroupBox1, txtContactPerson, Label10, "联系人", 70, 110)
+        NewField(GroupBox1, txtTel, Label9, "电话", 270, 110)
+        NewField(GroupBox1, txtAddress, Label13, "地址", 470, 110, 325)
+        NewField(GroupBox1, txtMEMO, Label12, "备注", 70, 140, 325)
+        NewCtl(GroupBox1, PType, "", 405, 137, 400, 28)
+        NewField(PType, cmbBill_Type, Label25, "开票类型", 60, 3, 65)
+        NewField(PType, cmbSK_PJ, Label28, "收款票据", 190, 3, 65)
+        NewField(PType, txtKP_Money, lblKP_Money, "开票金额", 320, 3, 70)
+        cmbSK_Type.Items.AddRange("现金,转账,支票".Split(","c))
+        cmbBill_Type.Items.AddRange("不开票,普通发票,增值税发票".Split(","c))
+        cmbSK_PJ.Items.AddRange("收据,发票".Split(","c))
+        cmbRequest_Flag.Items.AddRange("未审核,已审核".Split(","c))
+        NewCtl(Me, GroupBoxP, "商品", 5, 205, 810, 80)
+        NewField(GroupBoxP, txtProduct_Code, Label5, "商品编码", 70, 20)
+        NewField(GroupBoxP, txtProduct_Name, Label14, "名称", 270, 20)
+        NewField(GroupBoxP, txtProduct_Model, Label15, "型号", 470, 20)
+        NewField(GroupBoxP, txtProduct_Unit, Label16, "单位", 670, 20)
+        NewField(GroupBoxP, txtSale_Price, Label17, "零售价", 70, 50, 50)
+        NewField(GroupBoxP, txtAmount, Label19, "数量", 180, 50, 50)
+        NewField(GroupBoxP, txtProductPrice, Label4, "单价", 290, 50, 50)
+        NewField(GroupBoxP, txtProduct_Money, Label6, "金额", 400, 50, 50)
+        NewField(GroupBoxP, txtZKL, lblzkl, "折扣率", 510, 50, 50)
+        NewCtl(GroupBoxP, btnAdd, "新增", 580, 48, 65, 25)
+        NewCtl(GroupBoxP, btnUpdate, "修改", 655, 48, 65, 25)
+        NewCtl(GroupBoxP, btnDel, "删除", 730, 48, 65, 25)
+        NewCtl(Me, GroupBox2, "明细", 5, 290, 810, 230)
+        NewCtl(GroupBox2, dvMain, "", 5, 15, 800, 210)
         dvMain.AllowUserToAddRows = False
         dvMain.ReadOnly = True
         dvMain.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         For Each s As String In "商品编码,名称,型号,单位,零售价,数量,单价,金额,折扣率".Split(","c)
             dvMain.Columns.Add(s, s)
         Next
-        GroupBox3 = NewCtl(Of GroupBox)(Me, "合计", 5, 525, 400, 60)
-        txtTotalAmount = NewField(Of TextBox)(GroupBox3, Label7, "合计数量", 70, 25, 115)
-        txtTotalMoney = NewField(Of TextBox)(GroupBox3, Label1, "合计金额", 260, 25, 125)
-        bgZDZK = NewCtl(Of GroupBox)(Me, "整单折扣", 410, 525, 405, 60)
-        txtZDZK = NewField(Of TextBox)(bgZDZK, Label22, "整单折扣", 70, 25, 125)
-        btnZDZK = NewCtl(Of Button)(bgZDZK, "折扣", 210, 23, 75, 25)
-        GroupBox4 = NewCtl(Of GroupBox)(Me, "", 5, 588, 400, 55)
-        btnSave = NewCtl(Of Button)(GroupBox4, "保存", 10, 18, 85, 27)
-        btnClear = NewCtl(Of Button)(GroupBox4, "清空", 105, 18, 85, 27)
-        btnSearch = NewCtl(Of Button)(GroupBox4, "查询", 200, 18, 85, 27)
-        btnPrint = NewCtl(Of Button)(GroupBox4, "打印", 295, 18, 85, 27)
-        GroupBox6 = NewCtl(Of GroupBox)(Me, "", 410, 588, 405, 55)
-        ProgressBar1 = NewCtl(Of ProgressBar)(GroupBox6, "", 10, 22, 120, 20)
-        ProgressBar2 = NewCtl(Of ProgressBar)(GroupBox6, "", 140, 22, 120, 20)
-        pro = NewCtl(Of ProgressBar)(GroupBox6, "", 270, 22, 125, 20)
+        NewCtl(Me, GroupBox3, "合计", 5, 525, 400, 60)
+        NewField(GroupBox3, txtTotalAmount, Label7, "合计数量", 70, 25, 115)
+        NewField(GroupBox3, txtTotalMoney, Label1, "合计金额", 260, 25)
+        NewCtl(Me, bgZDZK, "整单折扣", 410, 525, 405, 60)
+        NewField(bgZDZK, txtZDZK, Label22, "整单折扣", 70, 25)
+        NewCtl(bgZDZK, btnZDZK, "折扣", 210, 23, 75, 25)
+        NewCtl(Me, GroupBox4, "", 5, 588, 400, 55)
+        NewCtl(GroupBox4, btnSave, "保存", 10, 18, 85, 27)
+        NewCtl(GroupBox4, btnClear, "清空", 105, 18, 85, 27)
+        NewCtl(GroupBox4, btnSearch, "查询", 200, 18, 85, 27)
+        NewCtl(GroupBox4, btnPrint, "打印", 295, 18, 85, 27)
+        NewCtl(Me, GroupBox6, "", 410, 588, 405, 55)
+        NewCtl(GroupBox6, ProgressBar1, "", 10, 22, 120, 20)
+        NewCtl(GroupBox6, ProgressBar2, "", 140, 22, 120, 20)
+        NewCtl(GroupBox6, pro, "", 270, 22, 125, 20)
     End Sub
 
 End Class
