@@ -117,20 +117,15 @@ Partial Public Class frmMain
     Private Sub cmbKH_ID_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbKH_ID.SelectedIndexChanged
     End Sub
 
-    ''' <summary>
-    ''' Builds a command whose values go in as the parameters @p0, @p1 … in the order given.
-    ''' </summary>
+    'A command whose values go in, in order, for its ? marks.
     Private Function NewCmd(ByVal conn As MySqlConnection, ByVal tran As MySqlTransaction, ByVal sql As String, ByVal ParamArray vals() As Object) As MySqlCommand
         Dim cmd As New MySqlCommand(sql, conn, tran)
-        For i As Integer = 0 To vals.Length - 1
-            cmd.Parameters.AddWithValue("@p" & i, vals(i))
+        For Each v As Object In vals
+            cmd.Parameters.Add(New MySqlParameter With {.Value = v})
         Next
         Return cmd
     End Function
 
-    ''' <summary>
-    ''' Reads the rows of a query; a database error is shown and gives Nothing.
-    ''' </summary>
     Private Function GetTable(ByVal sql As String, ByVal ParamArray vals() As Object) As DataTable
         Try
             Using conn As New MySqlConnection(g_strVBConn)
@@ -139,7 +134,7 @@ Partial Public Class frmMain
                 Return dt
             End Using
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text)
+            MessageBox.Show(ex.Message, Text)
             Return Nothing
         End Try
     End Function
@@ -153,10 +148,7 @@ Partial Public Class frmMain
         cmb.SelectedValue = value & ""
     End Sub
 
-    ''' <summary>
-    ''' Fills the lists from the database, sets the defaults from the g_ fields and applies the
-    ''' flags, where "1" means on.
-    ''' </summary>
+    'The flags are on when "1".
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs)
         FillList(cmbRequest_Dept, "select dept_id, dept_name from dept", g_strDept_ID)
         FillList(cmbKH_ID, "select kh_id, kh_name from customer", g_strShopGrade_ID)
@@ -175,12 +167,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
+        If e.KeyCode = Keys.Enter Then SelectNextControl(ActiveControl, True, True, True, True)
     End Sub
 
-    ''' <summary>
-    ''' Money = quantity × price; with a sale price known, the discount rate is price / sale price.
-    ''' </summary>
+    'Money = quantity × price; the discount rate = price / sale price.
     Private Sub GetProduct_Money()
         txtProduct_Money.Text = ""
         If Not IsNumeric(txtAmount.Text) OrElse Not IsNumeric(txtProductPrice.Text) Then Return
@@ -199,37 +189,34 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub funAddProduct()
-        Dim dt As DataTable = GetTable("select product_name, product_model, product_unit, sale_price from product where product_code = @p0", txtProduct_Code.Text.Trim())
+        Dim dt As DataTable = GetTable("select product_name, product_model, product_unit, sale_price from product where product_code = ?", txtProduct_Code.Text.Trim())
         If dt Is Nothing Then Return
         If dt.Rows.Count = 0 Then
-            MessageBox.Show("商品编码不存在", Me.Text)
+            MessageBox.Show("商品编码不存在", Text)
             Return
         End If
-        txtProduct_Name.Text = dt.Rows(0)(0) & ""
-        txtProduct_Model.Text = dt.Rows(0)(1) & ""
-        txtProduct_Unit.Text = dt.Rows(0)(2) & ""
-        txtSale_Price.Text = dt.Rows(0)(3) & ""
+        Dim boxes() As TextBox = {txtProduct_Code, txtProduct_Name, txtProduct_Model, txtProduct_Unit, txtSale_Price, txtAmount, txtProductPrice, txtProduct_Money, txtZKL}
+        For i As Integer = 0 To 3
+            boxes(i + 1).Text = dt.Rows(0)(i) & ""
+        Next
         If txtProductPrice.Text = "" Then txtProductPrice.Text = txtSale_Price.Text
         GetProduct_Money()
         If txtProduct_Money.Text = "" OrElse Val(txtAmount.Text) <= 0 Then
-            MessageBox.Show("请输入正确的数量和单价", Me.Text)
+            MessageBox.Show("数量或单价不对", Text)
             Return
         End If
-        dvMain.Rows.Add(txtProduct_Code.Text.Trim(), txtProduct_Name.Text, txtProduct_Model.Text, txtProduct_Unit.Text, txtSale_Price.Text, txtAmount.Text, txtProductPrice.Text, txtProduct_Money.Text, txtZKL.Text)
+        dvMain.Rows.Add(Array.ConvertAll(boxes, Function(t) t.Text.Trim()))
         GetTotal()
-        For Each t As TextBox In New TextBox() {txtProduct_Code, txtProduct_Name, txtProduct_Model, txtProduct_Unit, txtSale_Price, txtAmount, txtProductPrice, txtProduct_Money, txtZKL}
+        For Each t As TextBox In boxes
             t.Text = ""
         Next
-        txtProduct_Code.Focus()
     End Sub
 
-    ''' <summary>
-    ''' Asks for a new quantity (数量) of the current line; anything but a positive number changes nothing.
-    ''' </summary>
+    'SL = 数量: asks for the current line's new quantity.
     Private Sub funUpdateSL()
         Dim r As DataGridViewRow = dvMain.CurrentRow
         If r Is Nothing OrElse Not btnUpdate.Enabled Then Return
-        Dim s As String = InputBox("数量", Me.Text, r.Cells(5).Value)
+        Dim s As String = InputBox("数量", Text, r.Cells(5).Value)
         If Not IsNumeric(s) OrElse Val(s) <= 0 Then Return
         r.Cells(5).Value = s
         r.Cells(7).Value = Format(CDec(s) * CDec(r.Cells(6).Value), "0.00")
@@ -237,18 +224,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub funDelProduct()
-        If dvMain.CurrentRow Is Nothing Then Return
-        If MessageBox.Show("删除当前商品？", Me.Text, MessageBoxButtons.YesNo) <> DialogResult.Yes Then Return
+        If dvMain.CurrentRow Is Nothing OrElse MessageBox.Show("删除？", Text, MessageBoxButtons.YesNo) <> DialogResult.Yes Then Return
         dvMain.Rows.Remove(dvMain.CurrentRow)
         GetTotal()
     End Sub
 
-    ''' <summary>
-    ''' Writes the header and one row per line in one transaction; the new number goes to txtNo.
-    ''' </summary>
     Private Sub funSave()
         If cmbKH_ID.SelectedValue Is Nothing OrElse dvMain.Rows.Count = 0 Then
-            MessageBox.Show("请选择客户并录入商品", Me.Text)
+            MessageBox.Show("请选择客户并录入商品", Text)
             Return
         End If
         Using conn As New MySqlConnection(g_strVBConn)
@@ -256,21 +239,20 @@ Partial Public Class frmMain
             Try
                 conn.Open()
                 tran = conn.BeginTransaction()
-                Dim cmd As MySqlCommand = NewCmd(conn, tran, "insert into request (dept_id, kh_id, request_date, delivery_date, sk_date, dd_man, dd_man_tel, sk_type, area_id, bill_type, sk_pj, request_flag, order_no, address, contact_person, tel, memo, total_amount, total_money, zdzk, kp_money) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, @p16, @p17, @p18, @p19, @p20)",
+                Dim cmd As MySqlCommand = NewCmd(conn, tran, "insert into request values (null, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, nullif(?, ''), nullif(?, ''))",
                     cmbRequest_Dept.SelectedValue, cmbKH_ID.SelectedValue, txtRequest_Date.Value.Date, txtDelivery_Date.Value.Date, txtSK_Date.Value.Date, cmbDD_Man.SelectedValue, txtDD_Man_Tel.Text, cmbSK_Type.Text, cmbArea_ID.SelectedValue, cmbBill_Type.Text, cmbSK_PJ.Text, cmbRequest_Flag.Text,
-                    txtOrder_No.Text, txtAddress.Text, txtContactPerson.Text, txtTel.Text, txtMEMO.Text, txtTotalAmount.Text, txtTotalMoney.Text, IIf(txtZDZK.Text = "", Nothing, txtZDZK.Text), IIf(txtKP_Money.Text = "", Nothing, txtKP_Money.Text))
+                    txtOrder_No.Text, txtAddress.Text, txtContactPerson.Text, txtTel.Text, txtMEMO.Text, txtTotalAmount.Text, txtTotalMoney.Text, txtZDZK.Text, txtKP_Money.Text)
                 cmd.ExecuteNonQuery()
                 For Each r As DataGridViewRow In dvMain.Rows
-                    NewCmd(conn, tran, "insert into request_detail (request_no, product_code, amount, price, money, zkl) values (@p0, @p1, @p2, @p3, @p4, @p5)",
-                        cmd.LastInsertedId, r.Cells(0).Value, r.Cells(5).Value, r.Cells(6).Value, r.Cells(7).Value, IIf(r.Cells(8).Value = "", Nothing, r.Cells(8).Value)).ExecuteNonQuery()
+                    NewCmd(conn, tran, "insert into request_detail values (?, ?, ?, ?, ?, nullif(?, ''))", cmd.LastInsertedId, r.Cells(0).Value, r.Cells(5).Value, r.Cells(6).Value, r.Cells(7).Value, r.Cells(8).Value).ExecuteNonQuery()
                 Next
                 tran.Commit()
                 g_strRequest_No = cmd.LastInsertedId
                 txtNo.Text = g_strRequest_No
-                MessageBox.Show("保存成功，单号：" & g_strRequest_No, Me.Text)
+                MessageBox.Show("保存成功，单号：" & g_strRequest_No, Text)
             Catch ex As Exception
                 If tran IsNot Nothing Then tran.Rollback()
-                MessageBox.Show(ex.Message, Me.Text)
+                MessageBox.Show(ex.Message, Text)
             End Try
         End Using
     End Sub
