@@ -175,7 +175,7 @@ Partial Public Class frmMain
         txtProduct_Money.Text = ""
         If Not IsNumeric(txtAmount.Text) OrElse Not IsNumeric(txtProductPrice.Text) Then Return
         txtProduct_Money.Text = Format(CDec(txtAmount.Text) * CDec(txtProductPrice.Text), "0.00")
-        If Val(txtSale_Price.Text) > 0 Then txtZKL.Text = Format(CDec(txtProductPrice.Text) / CDec(txtSale_Price.Text), "0.00")
+        If Val(txtSale_Price.Text) > 0 Then txtZKL.Text = Format(CDec(txtProductPrice.Text) / Val(txtSale_Price.Text), "0.00")
     End Sub
 
     Private Sub GetTotal()
