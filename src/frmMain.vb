@@ -3,7 +3,6 @@
 ' passes straight to one form method, so these handlers keep no logic or state of their own. The
 ' update button and a grid double-click share funUpdateSL, and leaving either the amount or the
 ' price box runs GetProduct_Money.
-Imports System.Security.Permissions
 
 Partial Public Class frmMain
     ''客户ID
